@@ -550,57 +550,57 @@ L0:
 	Private Sub MAP_Clear_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MAP_Clear.Click
 		
 		For I = 0 To 6
-			map1(I).BackColor = System.Drawing.ColorTranslator.FromOle(&H8000000F)
-			map2(I).BackColor = System.Drawing.ColorTranslator.FromOle(&H8000000F)
-			map3(I).BackColor = System.Drawing.ColorTranslator.FromOle(&H8000000F)
-			map4(I).BackColor = System.Drawing.ColorTranslator.FromOle(&H8000000F)
-			map5(I).BackColor = System.Drawing.ColorTranslator.FromOle(&H8000000F)
+			map1(I).BackColor = System.Drawing.SystemColors.Control
+			map2(I).BackColor = System.Drawing.SystemColors.Control
+			map3(I).BackColor = System.Drawing.SystemColors.Control
+			map4(I).BackColor = System.Drawing.SystemColors.Control
+			map5(I).BackColor = System.Drawing.SystemColors.Control
 		Next I
 	End Sub
 	
 	Private Sub map1_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles map1.Click
 		Dim Index As Short = map1.GetIndex(eventSender)
 		' Each click toggles the cell between the two colours.
-		If System.Drawing.ColorTranslator.ToOle(map1(Index).BackColor) = &H8000000F Then
-			map1(Index).BackColor = System.Drawing.ColorTranslator.FromOle(&H80000008)
+		If map1(Index).BackColor = System.Drawing.SystemColors.Control Then
+			map1(Index).BackColor = System.Drawing.SystemColors.WindowText
 		Else
-			map1(Index).BackColor = System.Drawing.ColorTranslator.FromOle(&H8000000F)
+			map1(Index).BackColor = System.Drawing.SystemColors.Control
 		End If
 	End Sub
 	
 	Private Sub map2_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles map2.Click
 		Dim Index As Short = map2.GetIndex(eventSender)
-		If System.Drawing.ColorTranslator.ToOle(map2(Index).BackColor) = &H8000000F Then
-			map2(Index).BackColor = System.Drawing.ColorTranslator.FromOle(&H80000008)
+		If map2(Index).BackColor = System.Drawing.SystemColors.Control Then
+			map2(Index).BackColor = System.Drawing.SystemColors.WindowText
 		Else
-			map2(Index).BackColor = System.Drawing.ColorTranslator.FromOle(&H8000000F)
+			map2(Index).BackColor = System.Drawing.SystemColors.Control
 		End If
 	End Sub
 	
 	Private Sub map3_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles map3.Click
 		Dim Index As Short = map3.GetIndex(eventSender)
-		If System.Drawing.ColorTranslator.ToOle(map3(Index).BackColor) = &H8000000F Then
-			map3(Index).BackColor = System.Drawing.ColorTranslator.FromOle(&H80000008)
+		If map3(Index).BackColor = System.Drawing.SystemColors.Control Then
+			map3(Index).BackColor = System.Drawing.SystemColors.WindowText
 		Else
-			map3(Index).BackColor = System.Drawing.ColorTranslator.FromOle(&H8000000F)
+			map3(Index).BackColor = System.Drawing.SystemColors.Control
 		End If
 	End Sub
 	
 	Private Sub map4_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles map4.Click
 		Dim Index As Short = map4.GetIndex(eventSender)
-		If System.Drawing.ColorTranslator.ToOle(map4(Index).BackColor) = &H8000000F Then
-			map4(Index).BackColor = System.Drawing.ColorTranslator.FromOle(&H80000008)
+		If map4(Index).BackColor = System.Drawing.SystemColors.Control Then
+			map4(Index).BackColor = System.Drawing.SystemColors.WindowText
 		Else
-			map4(Index).BackColor = System.Drawing.ColorTranslator.FromOle(&H8000000F)
+			map4(Index).BackColor = System.Drawing.SystemColors.Control
 		End If
 	End Sub
 	
 	Private Sub map5_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles map5.Click
 		Dim Index As Short = map5.GetIndex(eventSender)
-		If System.Drawing.ColorTranslator.ToOle(map5(Index).BackColor) = &H8000000F Then
-			map5(Index).BackColor = System.Drawing.ColorTranslator.FromOle(&H80000008)
+		If map5(Index).BackColor = System.Drawing.SystemColors.Control Then
+			map5(Index).BackColor = System.Drawing.SystemColors.WindowText
 		Else
-			map5(Index).BackColor = System.Drawing.ColorTranslator.FromOle(&H8000000F)
+			map5(Index).BackColor = System.Drawing.SystemColors.Control
 		End If
 	End Sub
 	

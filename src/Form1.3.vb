@@ -64,7 +64,7 @@ Partial Friend Class Form1
 		OpenFileOpen.FileName = OpenFileSave.FileName
 		read_data = OpenFileOpen.FileName
 		
-		If OpenFileOpen.FileName = "VFD.vfd" Then
+		If System.IO.Path.GetFileName(OpenFileOpen.FileName) = "VFD.vfd" Then
 			MsgBox("VFD.vfd can't be saved")
 			Exit Sub
 		End If
@@ -280,31 +280,31 @@ noconvert:
 		rec_data(udc_addr) = x3
 		rec_data(udc_addr + 1) = 0
 		For I = 0 To 6
-			If System.Drawing.ColorTranslator.ToOle(map1(I).BackColor) = -2147483640 Then
+			If map1(I).BackColor = System.Drawing.SystemColors.WindowText Then
 				rec_data(udc_addr + 1) = rec_data(udc_addr + 1) + CDbl(2 ^ I)
 			End If
 		Next 
 		rec_data(udc_addr + 2) = 0
 		For I = 0 To 6
-			If System.Drawing.ColorTranslator.ToOle(map2(I).BackColor) = -2147483640 Then
+			If map2(I).BackColor = System.Drawing.SystemColors.WindowText Then
 				rec_data(udc_addr + 2) = rec_data(udc_addr + 2) + CDbl(2 ^ I)
 			End If
 		Next 
 		rec_data(udc_addr + 3) = 0
 		For I = 0 To 6
-			If System.Drawing.ColorTranslator.ToOle(map3(I).BackColor) = -2147483640 Then
+			If map3(I).BackColor = System.Drawing.SystemColors.WindowText Then
 				rec_data(udc_addr + 3) = rec_data(udc_addr + 3) + CDbl(2 ^ I)
 			End If
 		Next 
 		rec_data(udc_addr + 4) = 0
 		For I = 0 To 6
-			If System.Drawing.ColorTranslator.ToOle(map4(I).BackColor) = -2147483640 Then
+			If map4(I).BackColor = System.Drawing.SystemColors.WindowText Then
 				rec_data(udc_addr + 4) = rec_data(udc_addr + 4) + CDbl(2 ^ I)
 			End If
 		Next 
 		rec_data(udc_addr + 5) = 0
 		For I = 0 To 6
-			If System.Drawing.ColorTranslator.ToOle(map5(I).BackColor) = -2147483640 Then
+			If map5(I).BackColor = System.Drawing.SystemColors.WindowText Then
 				rec_data(udc_addr + 5) = rec_data(udc_addr + 5) + CDbl(2 ^ I)
 			End If
 		Next 
@@ -317,11 +317,11 @@ noconvert:
 	''' </summary>
 	Sub map_reset()
 		For I = 0 To 6
-			map1(I).BackColor = System.Drawing.ColorTranslator.FromOle(&H8000000F)
-			map2(I).BackColor = System.Drawing.ColorTranslator.FromOle(&H8000000F)
-			map3(I).BackColor = System.Drawing.ColorTranslator.FromOle(&H8000000F)
-			map4(I).BackColor = System.Drawing.ColorTranslator.FromOle(&H8000000F)
-			map5(I).BackColor = System.Drawing.ColorTranslator.FromOle(&H8000000F)
+			map1(I).BackColor = System.Drawing.SystemColors.Control
+			map2(I).BackColor = System.Drawing.SystemColors.Control
+			map3(I).BackColor = System.Drawing.SystemColors.Control
+			map4(I).BackColor = System.Drawing.SystemColors.Control
+			map5(I).BackColor = System.Drawing.SystemColors.Control
 		Next 
 		If rec_data(udc_addr) = 0 Then
 			UDC_TEXT.Text = ""
@@ -330,19 +330,19 @@ noconvert:
 		End If
 		For I = 0 To 6
 			If (rec_data(udc_addr + 1) And CDbl(2 ^ I)) <> 0 Then
-				map1(I).BackColor = System.Drawing.ColorTranslator.FromOle(&H80000008)
+				map1(I).BackColor = System.Drawing.SystemColors.WindowText
 			End If
 			If (rec_data(udc_addr + 2) And CDbl(2 ^ I)) <> 0 Then
-				map2(I).BackColor = System.Drawing.ColorTranslator.FromOle(&H80000008)
+				map2(I).BackColor = System.Drawing.SystemColors.WindowText
 			End If
 			If (rec_data(udc_addr + 3) And CDbl(2 ^ I)) <> 0 Then
-				map3(I).BackColor = System.Drawing.ColorTranslator.FromOle(&H80000008)
+				map3(I).BackColor = System.Drawing.SystemColors.WindowText
 			End If
 			If (rec_data(udc_addr + 4) And CDbl(2 ^ I)) <> 0 Then
-				map4(I).BackColor = System.Drawing.ColorTranslator.FromOle(&H80000008)
+				map4(I).BackColor = System.Drawing.SystemColors.WindowText
 			End If
 			If (rec_data(udc_addr + 5) And CDbl(2 ^ I)) <> 0 Then
-				map5(I).BackColor = System.Drawing.ColorTranslator.FromOle(&H80000008)
+				map5(I).BackColor = System.Drawing.SystemColors.WindowText
 			End If
 		Next 
 	End Sub

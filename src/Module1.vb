@@ -1,7 +1,12 @@
 Option Strict Off
 Option Explicit On
 Module Module1
-	Public Declare Function GetTickCount Lib "kernel32" () As Integer
+	''' <summary>
+	''' Milliseconds since the system started, the count that kernel32's GetTickCount gives.
+	''' </summary>
+	Public Function GetTickCount() As Integer
+		Return System.Environment.TickCount
+	End Function
     ''' <summary>
     ''' Waits DT milliseconds while still handling window events.
     ''' </summary>
