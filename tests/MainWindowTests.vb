@@ -8,7 +8,7 @@ Public Class MainWindowTests
 		Ui.WithForm(Sub(f)
 			Xunit.Assert.Equal({16, 10, 2, 2, 3, 11}, {f.Char_Renamed.Items.Count, f.Command_Renamed.Items.Count, f.BaudRate.Items.Count, f.Baud.Items.Count, f.Passthru.Items.Count, f.standby.Items.Count})
 			Xunit.Assert.True(f.Op_L1H.Checked And f.Op_L2H.Checked)
-			Xunit.Assert.Equal("00,100TrueTrue|" & UpperHex & "|" & LowerHex, Ui.Settings(f))
+			Xunit.Assert.Equal("0,0,1,0,0,True,True|" & UpperHex & "|" & LowerHex, Ui.Settings(f))
 		End Sub)
 	End Sub
 	
@@ -24,7 +24,7 @@ Public Class MainWindowTests
 			f.L1H(3).Text = "41"
 			f.L2H(40).Text = "42"
 			f.SetAllDefault.PerformClick()
-			Xunit.Assert.Equal("00,100TrueTrue|*,*,*, ,V,F,D, ,D,I,S,P,L,A,Y, , ,*,*,*|*,*,H,A,V,E, ,A, ,N,I,C,E, ,D,A,Y, ,A,N,D, ,T,H,A,N,K, ,Y,O,U,*,*,,,,,,,", Ui.Settings(f))
+			Xunit.Assert.Equal("0,0,1,0,0,True,True|*,*,*, ,V,F,D, ,D,I,S,P,L,A,Y, , ,*,*,*|*,*,H,A,V,E, ,A, ,N,I,C,E, ,D,A,Y, ,A,N,D, ,T,H,A,N,K, ,Y,O,U,*,*,,,,,,,", Ui.Settings(f))
 		End Sub)
 	End Sub
 	
@@ -85,7 +85,7 @@ Public Class MainWindowTests
 			Ui.Answers.Enqueue(file)
 			Ui.Answers.Enqueue("Cancel")
 			f.Load_Renamed.PerformClick()
-			Xunit.Assert.Equal("00,100TrueTrue", Ui.Settings(f).Split("|")(0))
+			Xunit.Assert.Equal("0,0,1,0,0,True,True", Ui.Settings(f).Split("|")(0))
 			Ui.Answers.Enqueue(file)
 			Ui.Answers.Enqueue("OK")
 			f.Load_Renamed.PerformClick()
