@@ -364,11 +364,11 @@ Partial Friend Class Form1
 		Dim DataArray(1024) As Byte ''Buffer
 		Dim cmdarray() As Byte
 		
-		Array.Clear(rec_data, 0, rec_data.Length)
 		If Me.Comm.SelectedIndex = 0 Then
 			MsgBox("Please select COM Port!!")
 			Exit Sub
 		End If
+		Array.Clear(rec_data, 0, rec_data.Length)
 		SerialPort1.PortName = Comm.Text 'open
 		
 		If Me.Baud.SelectedIndex = 0 Then
@@ -401,14 +401,14 @@ Partial Friend Class Form1
 		T = GetTickCount
 		Do 
 		Loop Until ((SerialPort1.BytesToRead >= 127) Or (GetTickCount - T > 3000))
-		SerialPort1.Read(DataArray, 0, 127)
+		q = SerialPort1.Read(DataArray, 0, 127)
 		For I = 0 To 126
 			rec_data(I) = DataArray(I)
 		Next I
 		SerialPort1.Close()
 		
 		' Byte 0 must be 0xAA, the same marker this tool sends to confirm a download.
-		If (rec_data(0) <> &HAAS) Or (UBound(rec_data) < 125) Then
+		If (rec_data(0) <> &HAAS) Or (UBound(rec_data) < 125) Or (q < 127) Then
 			MsgBox("Receive Check bit Error !!")
 			Exit Sub
 		End If
@@ -416,10 +416,10 @@ Partial Friend Class Form1
 		T = LBound(rec_data)
 		MsgBox("Upload O.K!")
 		
-		If rec_data(T + 2) < &H4S Then BaudRate.SelectedIndex = rec_data(T + 2)
-		If rec_data(T + 4) < &H11S Then Char_Renamed.SelectedIndex = rec_data(T + 4)
-		If rec_data(T + 6) < &H11S Then Command_Renamed.SelectedIndex = rec_data(T + 6)
-		If rec_data(T + 68) < &H4S Then Passthru.SelectedIndex = rec_data(T + 68)
+		If rec_data(T + 2) < &H2S Then BaudRate.SelectedIndex = rec_data(T + 2)
+		If rec_data(T + 4) < &H10S Then Char_Renamed.SelectedIndex = rec_data(T + 4)
+		If rec_data(T + 6) < &HAS Then Command_Renamed.SelectedIndex = rec_data(T + 6)
+		If rec_data(T + 68) < &H3S Then Passthru.SelectedIndex = rec_data(T + 68)
 		If rec_data(T + 1) < &HBS Then standby.SelectedIndex = rec_data(T + 1) 'auto_stadby
 		If rec_data(T + 3) < &H4S Then welcom_scroll = rec_data(T + 3) 'welcome_Scrollup 'movement
 		Select Case rec_data(T + 3)
@@ -475,19 +475,22 @@ Partial Friend Class Form1
 		OpenFileOpen.Filter = "VFD Files(*.vfd) | *.vfd"
 		OpenFileSave.Filter = "VFD Files(*.vfd) | *.vfd"
 		
-		OpenFileOpen.ShowDialog()
+		If OpenFileOpen.ShowDialog() = System.Windows.Forms.DialogResult.Cancel Then Exit Sub
 		OpenFileSave.FileName = OpenFileOpen.FileName
 		read_data = OpenFileOpen.FileName
 		
 		If read_data = "" Then Exit Sub
 		' DefaultButton2 makes Cancel the default, and only OK, which returns 1, loads the file.
 		I = MsgBox("Are you sure to Load ?", MsgBoxStyle.OKCancel + MsgBoxStyle.DefaultButton2, "Load File")
-		udc_addr = &H45S
-		udc_cont = 1
-		If I = 1 Then Call Refresh_AP()
 		On Error GoTo L0
+		If I = 1 Then
+			udc_addr = &H45S
+			udc_cont = 1
+			Call Refresh_AP()
+		End If
 		Exit Sub
 L0: 
+		FileClose(1)
 		MsgBox("Error")
 	End Sub
 	

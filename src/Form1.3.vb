@@ -59,7 +59,7 @@ Partial Friend Class Form1
 	Private Sub Save_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Save.Click
 		OpenFileOpen.Filter = "VFD Files(*.vfd) | *.vfd"
 		OpenFileSave.Filter = "VFD Files(*.vfd) | *.vfd"
-		OpenFileSave.ShowDialog()
+		If OpenFileSave.ShowDialog() = System.Windows.Forms.DialogResult.Cancel Then Exit Sub
 		
 		OpenFileOpen.FileName = OpenFileSave.FileName
 		read_data = OpenFileOpen.FileName
@@ -68,7 +68,6 @@ Partial Friend Class Form1
 			MsgBox("VFD.vfd can't be saved")
 			Exit Sub
 		End If
-		' An empty name means the dialog was cancelled.
 		If read_data = "" Then
 			Exit Sub
 		End If
@@ -168,7 +167,7 @@ Partial Friend Class Form1
 		For I = 1 To 40
 			L2A(I).Text = Mid(str2, I, 1)
 		Next 
-		For I = 69 To 72
+		For I = 69 To 122
 			rec_data(I) = 0
 		Next 
 		' Back to the first slot, which starts at index 69.
@@ -204,7 +203,7 @@ Partial Friend Class Form1
 			SerialPort1.Close()
 		Next Item_count
 		
-		If counter > 0 Then Comm.SelectedIndex = 0
+		Comm.SelectedIndex = 0
 	End Function
 	
 	Private Sub UDC_NEXT_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles UDC_NEXT.Click
@@ -411,8 +410,7 @@ noconvert:
 	End Sub
 	
 	''' <summary>
-	''' Every click rescans and rebuilds the list, so the choice resets to the blank entry when a
-	''' port is found.
+	''' Every click rescans and rebuilds the list, so the choice resets to the blank entry.
 	''' </summary>
 	Private Sub Comm_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Comm.Click
 		Dim auto_search_comport_result As Boolean

@@ -40,10 +40,27 @@ Public Class DisplayTests
 	
 	<Xunit.Fact()> Public Sub WithNoPortChosenNothingIsOpened()
 		Ui.WithForm(Sub(f)
+			f.SSTab1.SelectedIndex = 2
+			f.UDC_TEXT.Text = "41"
+			f.UDC_NEXT.PerformClick()
+			f.SSTab1.SelectedIndex = 0
 			f.Download.PerformClick()
 			f.GetSetting_Renamed.PerformClick()
-			Xunit.Assert.Equal({"Please select COM Port!!", "Please select COM Port!!"}, Ui.Said)
+			' A rescan that finds no port leaves the blank entry chosen.
+			Dim here As String = System.IO.Directory.GetCurrentDirectory()
+			System.IO.Directory.SetCurrentDirectory(System.IO.Path.GetTempPath())
+			Try
+				Ui.Click(f.Comm)
+			Finally
+				System.IO.Directory.SetCurrentDirectory(here)
+			End Try
+			f.GetSetting_Renamed.PerformClick()
+			Xunit.Assert.Equal({"Please select COM Port!!", "Please select COM Port!!", "Please select COM Port!!"}, Ui.Said)
 			Xunit.Assert.False(f.SerialPort1.IsOpen)
+			' The editor's stored character is kept.
+			f.SSTab1.SelectedIndex = 2
+			f.UDC_UP.PerformClick()
+			Xunit.Assert.Equal("41", f.UDC_TEXT.Text)
 		End Sub)
 	End Sub
 	

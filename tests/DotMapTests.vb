@@ -92,14 +92,28 @@ Public Class DotMapTests
 	
 	<Xunit.Fact()> Public Sub ASavedFileCarriesTheCharacterAndLoadShowsIt()
 		Dim file As String = System.IO.Path.GetTempFileName() & ".vfd"
+		Dim cleared As String = System.IO.Path.GetTempFileName() & ".vfd"
 		Ui.WithForm(Sub(f)
 			Draw(f, "7e")
+			f.UDC_NEXT.PerformClick()
+			Draw(f, "41")
 			f.UDC_NEXT.PerformClick()
 			f.SSTab1.SelectedIndex = 0
 			Ui.Answers.Enqueue(file)
 			f.Save.PerformClick()
-			Xunit.Assert.Equal(New Byte() {&H7E, 1, 0, 64, 0, 0}, System.IO.File.ReadAllBytes(file).Skip(68).Take(6).ToArray())
+			Xunit.Assert.Equal(New Byte() {&H7E, 1, 0, 64, 0, 0, &H41, 1, 0, 64, 0, 0}, System.IO.File.ReadAllBytes(file).Skip(68).Take(12).ToArray())
+			' A load that is not confirmed leaves the editor on its slot.
+			Ui.Answers.Enqueue(file)
+			Ui.Answers.Enqueue("Cancel")
+			f.Load_Renamed.PerformClick()
+			f.SSTab1.SelectedIndex = 2
+			f.UDC_UP.PerformClick()
+			Xunit.Assert.Equal("User Defined Character 2|41|" & Drawn, Editor(f))
 			f.SetAllDefault.PerformClick()
+			f.SSTab1.SelectedIndex = 0
+			Ui.Answers.Enqueue(cleared)
+			f.Save.PerformClick()
+			Xunit.Assert.Equal(New Byte(53) {}, System.IO.File.ReadAllBytes(cleared).Skip(68).Take(54).ToArray())
 			Ui.Answers.Enqueue(file)
 			f.Load_Renamed.PerformClick()
 			Xunit.Assert.Equal("User Defined Character  1|7E|" & Drawn, Editor(f))

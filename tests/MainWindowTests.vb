@@ -85,6 +85,9 @@ Public Class MainWindowTests
 			Ui.Answers.Enqueue(file)
 			Ui.Answers.Enqueue("Cancel")
 			f.Load_Renamed.PerformClick()
+			' A cancelled dialog loads nothing, though it was last given the saved file.
+			Ui.Answers.Enqueue("")
+			f.Load_Renamed.PerformClick()
 			Xunit.Assert.Equal("0,0,1,0,0,True,True", Ui.Settings(f).Split("|")(0))
 			Ui.Answers.Enqueue(file)
 			Ui.Answers.Enqueue("OK")
@@ -99,6 +102,7 @@ Public Class MainWindowTests
 		Dim folder As String = System.IO.Path.GetTempFileName()
 		System.IO.File.Delete(folder)
 		System.IO.Directory.CreateDirectory(folder)
+		Dim saved As String = System.IO.Path.Combine(folder, "saved.vfd")
 		Ui.WithForm(Sub(f)
 			Ui.Answers.Enqueue("")
 			f.Save.PerformClick()
@@ -106,6 +110,33 @@ Public Class MainWindowTests
 			f.Save.PerformClick()
 			Xunit.Assert.Equal({"VFD.vfd can't be saved"}, Ui.Said)
 			Xunit.Assert.Empty(System.IO.Directory.GetFiles(folder))
+			' A dialog cancelled after a save leaves that file as it was.
+			Ui.Answers.Enqueue(saved)
+			f.Save.PerformClick()
+			f.standby.SelectedIndex = 1
+			Ui.Answers.Enqueue("")
+			f.Save.PerformClick()
+			Xunit.Assert.Equal(0, System.IO.File.ReadAllBytes(saved)(0))
+		End Sub)
+	End Sub
+	
+	<Xunit.Fact()> Public Sub LoadSaysErrorForAFileItCannotTakeAndStillLoadsTheNext()
+		Dim bytes(125) As Byte
+		Dim files() As String = {System.IO.Path.GetTempFileName() & ".vfd", System.IO.Path.GetTempFileName() & ".vfd", System.IO.Path.GetTempFileName() & ".vfd"}
+		System.IO.File.WriteAllBytes(files(0), New Byte() {0, 1, 0})
+		' A baud index of 5 is past the end of its list.
+		bytes(1) = 5
+		System.IO.File.WriteAllBytes(files(1), bytes)
+		bytes(1) = 1
+		System.IO.File.WriteAllBytes(files(2), bytes)
+		Ui.WithForm(Sub(f)
+			For Each file As String In files
+				Ui.Answers.Enqueue(file)
+				Ui.Answers.Enqueue("OK")
+				f.Load_Renamed.PerformClick()
+			Next file
+			Xunit.Assert.Equal({"Are you sure to Load ?", "Error", "Are you sure to Load ?", "Error", "Are you sure to Load ?"}, Ui.Said)
+			Xunit.Assert.Equal(1, f.BaudRate.SelectedIndex)
 		End Sub)
 	End Sub
 End Class
