@@ -182,7 +182,6 @@ Partial Friend Class Form1
 	
 	Public Function auto_search_comport() As Boolean
 		Dim Item_count As Integer
-		Dim counter As Integer
 		
 		Comm.Items.Clear()
 		' Opening an absent or busy port throws; errors are ignored, so IsOpen stays false and the
@@ -198,7 +197,6 @@ Partial Friend Class Form1
 			
 			If SerialPort1.IsOpen Then 'If the port is open
 				Comm.Items.Add("Com" & Item_count.ToString) 'Adds the port that is open to the items in comboCOMM
-				counter = counter + 1
 			End If
 			SerialPort1.Close()
 		Next Item_count
