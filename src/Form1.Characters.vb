@@ -72,8 +72,8 @@ Partial Friend Class Form1
 			Exit Sub
 		End If
 		rec_data(2) = BaudRate.SelectedIndex
-		rec_data(4) = Char_Renamed.SelectedIndex
-		rec_data(6) = Command_Renamed.SelectedIndex
+		rec_data(4) = CharacterSet.SelectedIndex
+		rec_data(6) = CommandMode.SelectedIndex
 		rec_data(68) = Passthru.SelectedIndex
 		rec_data(1) = standby.SelectedIndex
 		
@@ -151,8 +151,8 @@ Partial Friend Class Form1
 	
 	Private Sub SetAllDefault_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles SetAllDefault.Click
 		BaudRate.SelectedIndex = 0
-		Char_Renamed.SelectedIndex = 0
-		Command_Renamed.SelectedIndex = 1
+		CharacterSet.SelectedIndex = 0
+		CommandMode.SelectedIndex = 1
 		Passthru.SelectedIndex = 0
 		standby.SelectedIndex = 0
 		' Modes are set before the text, because switching to ASCII rewrites the ASCII boxes.

@@ -20,22 +20,22 @@ Partial Friend Class Form1
 		End If
 		MyBase.Dispose(Disposing)
 	End Sub
-	Public WithEvents GetSetting_Renamed As System.Windows.Forms.Button
+	Public WithEvents GetSetting As System.Windows.Forms.Button
 	Public WithEvents Baud As System.Windows.Forms.ComboBox
 	Public WithEvents Comm As System.Windows.Forms.ComboBox
 	Public WithEvents Label7 As System.Windows.Forms.Label
 	Public WithEvents Label6 As System.Windows.Forms.Label
 	Public WithEvents Frame3 As System.Windows.Forms.GroupBox
 	Public WithEvents Save As System.Windows.Forms.Button
-	Public WithEvents Load_Renamed As System.Windows.Forms.Button
+	Public WithEvents LoadFile As System.Windows.Forms.Button
 	Public WithEvents Download As System.Windows.Forms.Button
 	Public WithEvents Label1 As System.Windows.Forms.Label
 	Public WithEvents Label2 As System.Windows.Forms.Label
 	Public WithEvents Label3 As System.Windows.Forms.Label
 	Public WithEvents Label4 As System.Windows.Forms.Label
 	Public WithEvents Label11 As System.Windows.Forms.Label
-	Public WithEvents Char_Renamed As System.Windows.Forms.ComboBox
-	Public WithEvents Command_Renamed As System.Windows.Forms.ComboBox
+	Public WithEvents CharacterSet As System.Windows.Forms.ComboBox
+	Public WithEvents CommandMode As System.Windows.Forms.ComboBox
 	Public WithEvents BaudRate As System.Windows.Forms.ComboBox
 	Public WithEvents Passthru As System.Windows.Forms.ComboBox
 	Public WithEvents standby As System.Windows.Forms.ComboBox

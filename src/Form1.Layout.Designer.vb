@@ -95,11 +95,11 @@ Partial Class Form1
 		Me.Comm = New System.Windows.Forms.ComboBox
 		Me.Label7 = New System.Windows.Forms.Label
 		Me.Baud = New System.Windows.Forms.ComboBox
-		Me.GetSetting_Renamed = New System.Windows.Forms.Button
+		Me.GetSetting = New System.Windows.Forms.Button
 		Me.Label1 = New System.Windows.Forms.Label
-		Me.Char_Renamed = New System.Windows.Forms.ComboBox
+		Me.CharacterSet = New System.Windows.Forms.ComboBox
 		Me.Label2 = New System.Windows.Forms.Label
-		Me.Command_Renamed = New System.Windows.Forms.ComboBox
+		Me.CommandMode = New System.Windows.Forms.ComboBox
 		Me.Label3 = New System.Windows.Forms.Label
 		Me.BaudRate = New System.Windows.Forms.ComboBox
 		Me.Label4 = New System.Windows.Forms.Label
@@ -107,7 +107,7 @@ Partial Class Form1
 		Me.Label11 = New System.Windows.Forms.Label
 		Me.standby = New System.Windows.Forms.ComboBox
 		Me.Save = New System.Windows.Forms.Button
-		Me.Load_Renamed = New System.Windows.Forms.Button
+		Me.LoadFile = New System.Windows.Forms.Button
 		Me.Download = New System.Windows.Forms.Button
 		Me.Frame1 = New System.Windows.Forms.GroupBox
 		Me.Op_L1A = New System.Windows.Forms.RadioButton
@@ -376,26 +376,26 @@ Partial Class Form1
 		Me.Baud.Size = New System.Drawing.Size(150, 21)
 		Me.Baud.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
 		Me.Frame3.Controls.Add(Me.Baud)
-		Me.GetSetting_Renamed.Location = New System.Drawing.Point(90, 90)
-		Me.GetSetting_Renamed.Size = New System.Drawing.Size(150, 28)
-		Me.GetSetting_Renamed.Text = "Get Setting"
-		Me.Frame3.Controls.Add(Me.GetSetting_Renamed)
+		Me.GetSetting.Location = New System.Drawing.Point(90, 90)
+		Me.GetSetting.Size = New System.Drawing.Size(150, 28)
+		Me.GetSetting.Text = "Get Setting"
+		Me.Frame3.Controls.Add(Me.GetSetting)
 		Me.Label1.Location = New System.Drawing.Point(300, 22)
 		Me.Label1.Size = New System.Drawing.Size(136, 20)
 		Me.Label1.Text = "Character Set"
 		Me._SSTab1_TabPage0.Controls.Add(Me.Label1)
-		Me.Char_Renamed.Location = New System.Drawing.Point(440, 20)
-		Me.Char_Renamed.Size = New System.Drawing.Size(220, 21)
-		Me.Char_Renamed.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
-		Me._SSTab1_TabPage0.Controls.Add(Me.Char_Renamed)
+		Me.CharacterSet.Location = New System.Drawing.Point(440, 20)
+		Me.CharacterSet.Size = New System.Drawing.Size(220, 21)
+		Me.CharacterSet.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+		Me._SSTab1_TabPage0.Controls.Add(Me.CharacterSet)
 		Me.Label2.Location = New System.Drawing.Point(300, 54)
 		Me.Label2.Size = New System.Drawing.Size(136, 20)
 		Me.Label2.Text = "Command Mode"
 		Me._SSTab1_TabPage0.Controls.Add(Me.Label2)
-		Me.Command_Renamed.Location = New System.Drawing.Point(440, 52)
-		Me.Command_Renamed.Size = New System.Drawing.Size(220, 21)
-		Me.Command_Renamed.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
-		Me._SSTab1_TabPage0.Controls.Add(Me.Command_Renamed)
+		Me.CommandMode.Location = New System.Drawing.Point(440, 52)
+		Me.CommandMode.Size = New System.Drawing.Size(220, 21)
+		Me.CommandMode.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+		Me._SSTab1_TabPage0.Controls.Add(Me.CommandMode)
 		Me.Label3.Location = New System.Drawing.Point(300, 86)
 		Me.Label3.Size = New System.Drawing.Size(136, 20)
 		Me.Label3.Text = "Display Baud Rate"
@@ -424,10 +424,10 @@ Partial Class Form1
 		Me.Save.Size = New System.Drawing.Size(120, 28)
 		Me.Save.Text = "Save to File"
 		Me._SSTab1_TabPage0.Controls.Add(Me.Save)
-		Me.Load_Renamed.Location = New System.Drawing.Point(12, 204)
-		Me.Load_Renamed.Size = New System.Drawing.Size(120, 28)
-		Me.Load_Renamed.Text = "Load from File"
-		Me._SSTab1_TabPage0.Controls.Add(Me.Load_Renamed)
+		Me.LoadFile.Location = New System.Drawing.Point(12, 204)
+		Me.LoadFile.Size = New System.Drawing.Size(120, 28)
+		Me.LoadFile.Text = "Load from File"
+		Me._SSTab1_TabPage0.Controls.Add(Me.LoadFile)
 		Me.Download.Location = New System.Drawing.Point(12, 240)
 		Me.Download.Size = New System.Drawing.Size(120, 28)
 		Me.Download.Text = "Download"

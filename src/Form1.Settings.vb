@@ -43,9 +43,9 @@ Partial Friend Class Form1
 		
 		rec_data(2) = BaudRate.SelectedIndex
 		
-		rec_data(4) = Char_Renamed.SelectedIndex
+		rec_data(4) = CharacterSet.SelectedIndex
 		
-		rec_data(6) = Command_Renamed.SelectedIndex
+		rec_data(6) = CommandMode.SelectedIndex
 		
 		rec_data(68) = Passthru.SelectedIndex
 		' % ESC/POS
@@ -296,35 +296,35 @@ Partial Friend Class Form1
 	End Sub
 	
 	Private Sub SettingTable()
-		Char_Renamed.Items.Add("USA/Eurpope  (Default)")
-		Char_Renamed.Items.Add("FRANCE")
-		Char_Renamed.Items.Add("GERMANY")
-		Char_Renamed.Items.Add("U.K")
-		Char_Renamed.Items.Add("DENMARK I")
-		Char_Renamed.Items.Add("SWEDEN")
-		Char_Renamed.Items.Add("ITALY")
-		Char_Renamed.Items.Add("SPAIN")
-		Char_Renamed.Items.Add("JAPAN")
-		Char_Renamed.Items.Add("NORWAY")
-		Char_Renamed.Items.Add("DENMARK II")
-		Char_Renamed.Items.Add("SLAVONIC/RUSSIA")
-		Char_Renamed.Items.Add("RUSSIA")
-		Char_Renamed.Items.Add("GREEK")
-		Char_Renamed.Items.Add("CZECH")
-		Char_Renamed.Items.Add("LATIVAIN")
-		Char_Renamed.SelectedIndex = 0
+		CharacterSet.Items.Add("USA/Eurpope  (Default)")
+		CharacterSet.Items.Add("FRANCE")
+		CharacterSet.Items.Add("GERMANY")
+		CharacterSet.Items.Add("U.K")
+		CharacterSet.Items.Add("DENMARK I")
+		CharacterSet.Items.Add("SWEDEN")
+		CharacterSet.Items.Add("ITALY")
+		CharacterSet.Items.Add("SPAIN")
+		CharacterSet.Items.Add("JAPAN")
+		CharacterSet.Items.Add("NORWAY")
+		CharacterSet.Items.Add("DENMARK II")
+		CharacterSet.Items.Add("SLAVONIC/RUSSIA")
+		CharacterSet.Items.Add("RUSSIA")
+		CharacterSet.Items.Add("GREEK")
+		CharacterSet.Items.Add("CZECH")
+		CharacterSet.Items.Add("LATIVAIN")
+		CharacterSet.SelectedIndex = 0
 		
-		Command_Renamed.Items.Add("LD220")
-		Command_Renamed.Items.Add("EPSON (Default)")
-		Command_Renamed.Items.Add("UTC/S")
-		Command_Renamed.Items.Add("UTC/P")
-		Command_Renamed.Items.Add("AEDEX")
-		Command_Renamed.Items.Add("ADM788")
-		Command_Renamed.Items.Add("DSP800")
-		Command_Renamed.Items.Add("CD5220")
-		Command_Renamed.Items.Add("EMAX")
-		Command_Renamed.Items.Add("LogicControl")
-		Command_Renamed.SelectedIndex = 1
+		CommandMode.Items.Add("LD220")
+		CommandMode.Items.Add("EPSON (Default)")
+		CommandMode.Items.Add("UTC/S")
+		CommandMode.Items.Add("UTC/P")
+		CommandMode.Items.Add("AEDEX")
+		CommandMode.Items.Add("ADM788")
+		CommandMode.Items.Add("DSP800")
+		CommandMode.Items.Add("CD5220")
+		CommandMode.Items.Add("EMAX")
+		CommandMode.Items.Add("LogicControl")
+		CommandMode.SelectedIndex = 1
 		
 		BaudRate.Items.Add("9600,n,8,1 (Default)")
 		BaudRate.Items.Add("19200,n,8,1")
@@ -359,7 +359,7 @@ Partial Friend Class Form1
 		standby.SelectedIndex = 0
 	End Sub
 	
-	Private Sub GetSetting_Renamed_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles GetSetting_Renamed.Click
+	Private Sub GetSetting_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles GetSetting.Click
 		'getdata from pos setting
 		Dim DataArray(1024) As Byte ''Buffer
 		Dim cmdarray() As Byte
@@ -417,8 +417,8 @@ Partial Friend Class Form1
 		MsgBox("Upload O.K!")
 		
 		If rec_data(T + 2) < &H2S Then BaudRate.SelectedIndex = rec_data(T + 2)
-		If rec_data(T + 4) < &H10S Then Char_Renamed.SelectedIndex = rec_data(T + 4)
-		If rec_data(T + 6) < &HAS Then Command_Renamed.SelectedIndex = rec_data(T + 6)
+		If rec_data(T + 4) < &H10S Then CharacterSet.SelectedIndex = rec_data(T + 4)
+		If rec_data(T + 6) < &HAS Then CommandMode.SelectedIndex = rec_data(T + 6)
 		If rec_data(T + 68) < &H3S Then Passthru.SelectedIndex = rec_data(T + 68)
 		If rec_data(T + 1) < &HBS Then standby.SelectedIndex = rec_data(T + 1) 'auto_stadby
 		If rec_data(T + 3) < &H4S Then welcom_scroll = rec_data(T + 3) 'welcome_Scrollup 'movement
@@ -471,7 +471,7 @@ Partial Friend Class Form1
 	End Sub
 	
 	
-	Private Sub Load_Renamed_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Load_Renamed.Click
+	Private Sub LoadFile_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles LoadFile.Click
 		OpenFileOpen.Filter = "VFD Files(*.vfd) | *.vfd"
 		OpenFileSave.Filter = "VFD Files(*.vfd) | *.vfd"
 		
@@ -507,9 +507,9 @@ L0:
 		
 		BaudRate.SelectedIndex = rec_data(2)
 		
-		Char_Renamed.SelectedIndex = rec_data(4)
+		CharacterSet.SelectedIndex = rec_data(4)
 		
-		Command_Renamed.SelectedIndex = rec_data(6)
+		CommandMode.SelectedIndex = rec_data(6)
 		
 		Passthru.SelectedIndex = rec_data(68)
 		

@@ -45,7 +45,7 @@ Public Class DisplayTests
 			f.UDC_NEXT.PerformClick()
 			f.SSTab1.SelectedIndex = 0
 			f.Download.PerformClick()
-			f.GetSetting_Renamed.PerformClick()
+			f.GetSetting.PerformClick()
 			' A rescan that finds no port leaves the blank entry chosen.
 			Dim here As String = System.IO.Directory.GetCurrentDirectory()
 			System.IO.Directory.SetCurrentDirectory(System.IO.Path.GetTempPath())
@@ -54,7 +54,7 @@ Public Class DisplayTests
 			Finally
 				System.IO.Directory.SetCurrentDirectory(here)
 			End Try
-			f.GetSetting_Renamed.PerformClick()
+			f.GetSetting.PerformClick()
 			Xunit.Assert.Equal({"Please select COM Port!!", "Please select COM Port!!", "Please select COM Port!!"}, Ui.Said)
 			Xunit.Assert.False(f.SerialPort1.IsOpen)
 			' The editor's stored character is kept.
@@ -67,8 +67,8 @@ Public Class DisplayTests
 	<Xunit.Fact()> Public Sub GetSettingBringsBackWhatDownloadSent()
 		Ui.WithForm(Sub(f)
 			f.BaudRate.SelectedIndex = 1
-			f.Char_Renamed.SelectedIndex = 4
-			f.Command_Renamed.SelectedIndex = 8
+			f.CharacterSet.SelectedIndex = 4
+			f.CommandMode.SelectedIndex = 8
 			f.Passthru.SelectedIndex = 2
 			f.standby.SelectedIndex = 10
 			f.Scrolllowline.Checked = False
@@ -78,7 +78,7 @@ Public Class DisplayTests
 			f.Download.PerformClick()
 			Dim sent As String = Ui.Settings(f)
 			f.SetAllDefault.PerformClick()
-			f.GetSetting_Renamed.PerformClick()
+			f.GetSetting.PerformClick()
 			Xunit.Assert.Equal({"Download O.K ! Please restart !", "Upload O.K!"}, Ui.Said)
 			Xunit.Assert.Equal(sent.Replace(",,,,,,,", ",00,00,00,00,00,00,00"), Ui.Settings(f))
 			Xunit.Assert.False(f.SerialPort1.IsOpen)
@@ -91,7 +91,7 @@ Public Class DisplayTests
 				WithCom4(farEnd, Sub()
 					Ui.Click(f.Comm)
 					f.Comm.SelectedIndex = 2
-					f.GetSetting_Renamed.PerformClick()
+					f.GetSetting.PerformClick()
 					f.Download.PerformClick()
 				End Sub)
 			Next farEnd

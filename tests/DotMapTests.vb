@@ -105,7 +105,7 @@ Public Class DotMapTests
 			' A load that is not confirmed leaves the editor on its slot.
 			Ui.Answers.Enqueue(file)
 			Ui.Answers.Enqueue("Cancel")
-			f.Load_Renamed.PerformClick()
+			f.LoadFile.PerformClick()
 			f.SSTab1.SelectedIndex = 2
 			f.UDC_UP.PerformClick()
 			Xunit.Assert.Equal("User Defined Character 2|41|" & Drawn, Editor(f))
@@ -115,7 +115,7 @@ Public Class DotMapTests
 			f.Save.PerformClick()
 			Xunit.Assert.Equal(New Byte(53) {}, System.IO.File.ReadAllBytes(cleared).Skip(68).Take(54).ToArray())
 			Ui.Answers.Enqueue(file)
-			f.Load_Renamed.PerformClick()
+			f.LoadFile.PerformClick()
 			Xunit.Assert.Equal("User Defined Character  1|7E|" & Drawn, Editor(f))
 		End Sub)
 	End Sub

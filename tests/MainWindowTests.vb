@@ -6,7 +6,7 @@ Public Class MainWindowTests
 	
 	<Xunit.Fact()> Public Sub StartsWithItsListsAndTheDefaultsInHexView()
 		Ui.WithForm(Sub(f)
-			Xunit.Assert.Equal({16, 10, 2, 2, 3, 11}, {f.Char_Renamed.Items.Count, f.Command_Renamed.Items.Count, f.BaudRate.Items.Count, f.Baud.Items.Count, f.Passthru.Items.Count, f.standby.Items.Count})
+			Xunit.Assert.Equal({16, 10, 2, 2, 3, 11}, {f.CharacterSet.Items.Count, f.CommandMode.Items.Count, f.BaudRate.Items.Count, f.Baud.Items.Count, f.Passthru.Items.Count, f.standby.Items.Count})
 			Xunit.Assert.True(f.Op_L1H.Checked And f.Op_L2H.Checked)
 			Xunit.Assert.Equal("0,0,1,0,0,True,True|" & UpperHex & "|" & LowerHex, Ui.Settings(f))
 		End Sub)
@@ -15,8 +15,8 @@ Public Class MainWindowTests
 	<Xunit.Fact()> Public Sub SetAllDefaultPutsBackTheDefaults()
 		Ui.WithForm(Sub(f)
 			f.BaudRate.SelectedIndex = 1
-			f.Char_Renamed.SelectedIndex = 5
-			f.Command_Renamed.SelectedIndex = 7
+			f.CharacterSet.SelectedIndex = 5
+			f.CommandMode.SelectedIndex = 7
 			f.Passthru.SelectedIndex = 2
 			f.standby.SelectedIndex = 9
 			f.Scrollupline.Checked = False
@@ -65,8 +65,8 @@ Public Class MainWindowTests
 		Dim file As String = System.IO.Path.GetTempFileName() & ".vfd"
 		Ui.WithForm(Sub(f)
 			f.BaudRate.SelectedIndex = 1
-			f.Char_Renamed.SelectedIndex = 2
-			f.Command_Renamed.SelectedIndex = 3
+			f.CharacterSet.SelectedIndex = 2
+			f.CommandMode.SelectedIndex = 3
 			f.Passthru.SelectedIndex = 1
 			f.standby.SelectedIndex = 4
 			f.Scrollupline.Checked = False
@@ -84,14 +84,14 @@ Public Class MainWindowTests
 			f.SetAllDefault.PerformClick()
 			Ui.Answers.Enqueue(file)
 			Ui.Answers.Enqueue("Cancel")
-			f.Load_Renamed.PerformClick()
+			f.LoadFile.PerformClick()
 			' A cancelled dialog loads nothing, though it was last given the saved file.
 			Ui.Answers.Enqueue("")
-			f.Load_Renamed.PerformClick()
+			f.LoadFile.PerformClick()
 			Xunit.Assert.Equal("0,0,1,0,0,True,True", Ui.Settings(f).Split("|")(0))
 			Ui.Answers.Enqueue(file)
 			Ui.Answers.Enqueue("OK")
-			f.Load_Renamed.PerformClick()
+			f.LoadFile.PerformClick()
 			Xunit.Assert.Equal({"Are you sure to Load ?", "Are you sure to Load ?"}, Ui.Said)
 			' The file holds the blank boxes 34 to 40 as zero bytes, which Load shows as 00.
 			Xunit.Assert.Equal(saved.Replace(",,,,,,,", ",00,00,00,00,00,00,00"), Ui.Settings(f))
@@ -133,7 +133,7 @@ Public Class MainWindowTests
 			For Each file As String In files
 				Ui.Answers.Enqueue(file)
 				Ui.Answers.Enqueue("OK")
-				f.Load_Renamed.PerformClick()
+				f.LoadFile.PerformClick()
 			Next file
 			Xunit.Assert.Equal({"Are you sure to Load ?", "Error", "Are you sure to Load ?", "Error", "Are you sure to Load ?"}, Ui.Said)
 			Xunit.Assert.Equal(1, f.BaudRate.SelectedIndex)

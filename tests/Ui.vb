@@ -91,7 +91,7 @@ Friend Module Ui
 	''' The form's settings: the five lists, the two scroll boxes, then each line's boxes in the view shown.
 	''' </summary>
 	Public Function Settings(ByVal f As Form1) As String
-		Dim s As String = String.Join(",", f.BaudRate.SelectedIndex, f.Char_Renamed.SelectedIndex, f.Command_Renamed.SelectedIndex, f.Passthru.SelectedIndex, f.standby.SelectedIndex, f.Scrollupline.Checked, f.Scrolllowline.Checked)
+		Dim s As String = String.Join(",", f.BaudRate.SelectedIndex, f.CharacterSet.SelectedIndex, f.CommandMode.SelectedIndex, f.Passthru.SelectedIndex, f.standby.SelectedIndex, f.Scrollupline.Checked, f.Scrolllowline.Checked)
 		Return s & "|" & Line(If(f.Op_L1A.Checked, f.L1A, f.L1H), 20) & "|" & Line(If(f.Op_L2A.Checked, f.L2A, f.L2H), 40)
 	End Function
 	
