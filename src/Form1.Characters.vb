@@ -278,31 +278,31 @@ noconvert:
 		rec_data(udc_addr + 1) = 0
 		For I = 0 To 6
 			If map1(I).BackColor = System.Drawing.SystemColors.WindowText Then
-				rec_data(udc_addr + 1) = rec_data(udc_addr + 1) + CDbl(2 ^ I)
+				rec_data(udc_addr + 1) = rec_data(udc_addr + 1) + 2 ^ I
 			End If
 		Next 
 		rec_data(udc_addr + 2) = 0
 		For I = 0 To 6
 			If map2(I).BackColor = System.Drawing.SystemColors.WindowText Then
-				rec_data(udc_addr + 2) = rec_data(udc_addr + 2) + CDbl(2 ^ I)
+				rec_data(udc_addr + 2) = rec_data(udc_addr + 2) + 2 ^ I
 			End If
 		Next 
 		rec_data(udc_addr + 3) = 0
 		For I = 0 To 6
 			If map3(I).BackColor = System.Drawing.SystemColors.WindowText Then
-				rec_data(udc_addr + 3) = rec_data(udc_addr + 3) + CDbl(2 ^ I)
+				rec_data(udc_addr + 3) = rec_data(udc_addr + 3) + 2 ^ I
 			End If
 		Next 
 		rec_data(udc_addr + 4) = 0
 		For I = 0 To 6
 			If map4(I).BackColor = System.Drawing.SystemColors.WindowText Then
-				rec_data(udc_addr + 4) = rec_data(udc_addr + 4) + CDbl(2 ^ I)
+				rec_data(udc_addr + 4) = rec_data(udc_addr + 4) + 2 ^ I
 			End If
 		Next 
 		rec_data(udc_addr + 5) = 0
 		For I = 0 To 6
 			If map5(I).BackColor = System.Drawing.SystemColors.WindowText Then
-				rec_data(udc_addr + 5) = rec_data(udc_addr + 5) + CDbl(2 ^ I)
+				rec_data(udc_addr + 5) = rec_data(udc_addr + 5) + 2 ^ I
 			End If
 		Next 
 		
@@ -326,19 +326,19 @@ noconvert:
 			UDC_TEXT.Text = Hex(rec_data(udc_addr))
 		End If
 		For I = 0 To 6
-			If (rec_data(udc_addr + 1) And CDbl(2 ^ I)) <> 0 Then
+			If (rec_data(udc_addr + 1) And 2 ^ I) <> 0 Then
 				map1(I).BackColor = System.Drawing.SystemColors.WindowText
 			End If
-			If (rec_data(udc_addr + 2) And CDbl(2 ^ I)) <> 0 Then
+			If (rec_data(udc_addr + 2) And 2 ^ I) <> 0 Then
 				map2(I).BackColor = System.Drawing.SystemColors.WindowText
 			End If
-			If (rec_data(udc_addr + 3) And CDbl(2 ^ I)) <> 0 Then
+			If (rec_data(udc_addr + 3) And 2 ^ I) <> 0 Then
 				map3(I).BackColor = System.Drawing.SystemColors.WindowText
 			End If
-			If (rec_data(udc_addr + 4) And CDbl(2 ^ I)) <> 0 Then
+			If (rec_data(udc_addr + 4) And 2 ^ I) <> 0 Then
 				map4(I).BackColor = System.Drawing.SystemColors.WindowText
 			End If
-			If (rec_data(udc_addr + 5) And CDbl(2 ^ I)) <> 0 Then
+			If (rec_data(udc_addr + 5) And 2 ^ I) <> 0 Then
 				map5(I).BackColor = System.Drawing.SystemColors.WindowText
 			End If
 		Next 
@@ -411,8 +411,7 @@ noconvert:
 	''' Every click rescans and rebuilds the list, so the choice resets to the blank entry.
 	''' </summary>
 	Private Sub Comm_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Comm.Click
-		Dim auto_search_comport_result As Boolean
-		auto_search_comport_result = auto_search_comport()
+		auto_search_comport()
 	End Sub
 	
 	Private Sub _SSTab1_TabPage0_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles _SSTab1_TabPage0.Click

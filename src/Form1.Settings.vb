@@ -335,8 +335,7 @@ Partial Friend Class Form1
 		Baud.SelectedIndex = 0
 		
 		
-		Dim bb As Boolean
-		bb = auto_search_comport
+		auto_search_comport()
 		
 		' Index 0 counts as "no port chosen" in both Download and GetSetting.
 		Comm.SelectedIndex = 0
@@ -463,9 +462,7 @@ Partial Friend Class Form1
 	''' characters "27".
 	''' </summary>
 	Private Sub RS_output(ByRef dat As Byte)
-		Dim str1 As String
-		str1 = dat.ToString
-		SerialPort1.Write(str1)
+		SerialPort1.Write(dat.ToString)
 		Do 
 		Loop While SerialPort1.BytesToWrite >= 1
 	End Sub
