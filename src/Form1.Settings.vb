@@ -56,10 +56,10 @@ Partial Friend Class Form1
 		welcom_scroll = 0
 		' An unchecked box sets a bit: 1 for the upper line, 2 for the lower line. Both checked
 		' gives 0, which matches the decoding in GetSetting and Refresh_AP.
-		If Scrollupline.CheckState = 0 Then 'welcom scroll
+		If Scrollupline.CheckState = System.Windows.Forms.CheckState.Unchecked Then 'welcom scroll
 			welcom_scroll = welcom_scroll + 1
 		End If
-		If Scrolllowline.CheckState = 0 Then
+		If Scrolllowline.CheckState = System.Windows.Forms.CheckState.Unchecked Then
 			welcom_scroll = welcom_scroll + 2
 		End If
 		rec_data(3) = welcom_scroll
@@ -477,10 +477,10 @@ Partial Friend Class Form1
 		read_data = OpenFileOpen.FileName
 		
 		If read_data = "" Then Exit Sub
-		' DefaultButton2 makes Cancel the default, and only OK, which returns 1, loads the file.
+		' DefaultButton2 makes Cancel the default, and only OK loads the file.
 		I = MsgBox("Are you sure to Load ?", MsgBoxStyle.OKCancel + MsgBoxStyle.DefaultButton2, "Load File")
 		On Error GoTo L0
-		If I = 1 Then
+		If I = MsgBoxResult.Ok Then
 			udc_addr = &H45S
 			udc_cont = 1
 			Call Refresh_AP()
