@@ -62,13 +62,13 @@ Partial Friend Class Form1
 		If OpenFileSave.ShowDialog() = System.Windows.Forms.DialogResult.Cancel Then Exit Sub
 		
 		OpenFileOpen.FileName = OpenFileSave.FileName
-		read_data = OpenFileOpen.FileName
+		file_name = OpenFileOpen.FileName
 		
 		If System.IO.Path.GetFileName(OpenFileOpen.FileName) = "VFD.vfd" Then
 			MsgBox("VFD.vfd can't be saved")
 			Exit Sub
 		End If
-		If read_data = "" Then
+		If file_name = "" Then
 			Exit Sub
 		End If
 		rec_data(2) = BaudRate.SelectedIndex
@@ -138,7 +138,7 @@ Partial Friend Class Form1
 		Next 
 		
 		'寫入VFD.VFD檔
-		FileOpen(2, read_data, OpenMode.Binary)
+		FileOpen(2, file_name, OpenMode.Binary)
 		' Writes indexes 1-126 in order, so file offset 0 holds standby and offset 1 the baud
 		' index.
 		For Rcont = 1 To 126

@@ -474,9 +474,9 @@ Partial Friend Class Form1
 		
 		If OpenFileOpen.ShowDialog() = System.Windows.Forms.DialogResult.Cancel Then Exit Sub
 		OpenFileSave.FileName = OpenFileOpen.FileName
-		read_data = OpenFileOpen.FileName
+		file_name = OpenFileOpen.FileName
 		
-		If read_data = "" Then Exit Sub
+		If file_name = "" Then Exit Sub
 		' DefaultButton2 makes Cancel the default, and only OK loads the file.
 		I = MsgBox("Are you sure to Load ?", MsgBoxStyle.OKCancel + MsgBoxStyle.DefaultButton2, "Load File")
 		On Error GoTo L0
@@ -496,7 +496,7 @@ L0:
 	''' payload and without the header byte.
 	''' </summary>
 	Private Sub Refresh_AP()
-		FileOpen(1, read_data, OpenMode.Binary)
+		FileOpen(1, file_name, OpenMode.Binary)
 		For I = 1 To 126
 			FileGet(1, rec_data(I))
 		Next I

@@ -29,7 +29,7 @@ Imports VB = Microsoft.VisualBasic
 	''' </summary>
 	Dim setBuad As String
 	Dim length As Integer
-	Dim read_data As String
+	Dim file_name As String
 	Dim str2 As String
 	Dim str1 As String
 	Dim str3 As String
